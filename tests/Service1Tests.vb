@@ -1,14 +1,16 @@
 ' Starts the stand-in at the proxy's default address, on a fresh data folder.
 Public Class Backend
     Implements IDisposable
-    Private ReadOnly Host As ServiceModel.ServiceHost = Stub.Start(New Service1().Url, Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
+    Private ReadOnly Folder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    Private ReadOnly Host As ServiceModel.ServiceHost = Stub.Start(New Service1().Url, Folder)
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Host.Close()
+        Directory.Delete(Folder, True)
     End Sub
 End Class
 
-' Each reply goes through the proxy as a caller's would: XAsync with a TaskCompletionSource as its
+' Each call goes through the proxy as a caller's would: XAsync with a TaskCompletionSource as its
 ' userState, and e.Result read in the XCompleted handler.
 Public Class Service1Tests
     Implements IClassFixture(Of Backend)
@@ -147,7 +149,8 @@ Public Class Service1Tests
         Dim r As New TaskCompletionSource(Of Object)
         AddHandler P.obaviSQLkomanduCompleted, Sub(s, e) Take(e.UserState, Function() e.Error IsNot Nothing AndAlso e.Result = 0)
         P.obaviSQLkomanduAsync("NOT SQL", r)
-        Assert.IsType(Of TargetInvocationException)(Assert.Throws(Of AggregateException)(Sub() r.Task.Wait()).InnerException)
+        Dim thrown = Assert.IsType(Of TargetInvocationException)(Assert.Throws(Of AggregateException)(Sub() r.Task.Wait()).InnerException)
+        Assert.IsAssignableFrom(Of Web.Services.Protocols.SoapException)(thrown.InnerException)
     End Sub
 
     <Fact>
